@@ -134,7 +134,7 @@ Partial Public Class StartForm
                 Dim lst As New List(Of String)
 
                 ' Each top-level folder becomes one part, named after the folder, holding its
-                ' images in the order the file system returns them.
+                ' images, which the collection keeps in file-name order.
                 For Each folderFile As String In FileIO.FileSystem.GetFiles(folder, FileIO.SearchOption.SearchTopLevelOnly, "*.png", "*.jpg", "*.PNG", "*.JPG", "*.jpeg", "*.JPEG")
                     'Add them to the list -
                     lst.Add(folderFile)

@@ -23,7 +23,7 @@ Partial Public Class StartForm
                 ListFiles.Add(File)
             Next
 
-            myImgs.a = ListFiles.ToArray
+            myImgs.Image = ListFiles.ToArray
             myImgs.Folder = chosenFolder.Name
             newForm.Collection.Add(myImgs)
 
@@ -71,7 +71,7 @@ Partial Public Class StartForm
 
         newForm.Show(Me)
 
-        If chbBootSound.Checked = True And bootSound <> String.Empty Then
+        If chbBootSoundFolder.Checked = True And bootSound <> String.Empty Then
             Player.Ctlcontrols.stop()
             Player.URL = bootSound
             Player.Ctlcontrols.play()
