@@ -78,6 +78,18 @@ Public Class FolderTests
     End Sub
 
     <Fact>
+    Public Sub APreviewAfterTroubleshootingWritesDescTxtAnew()
+        ChooseFolder(Anim.Parts("folders", 1))
+        SetLoop(main.btnAddLoop, "part0", 0, 0)
+        Ui.Run(Sub()
+                   main.TroubleshootToolStripMenuItem.PerformClick()
+                   main.btnTroubleshoot.PerformClick()
+                   Ui.Click(main.PictureBox1)
+               End Sub)
+        Assert.Equal({"0.0", "0.0"}, Anim.Play(main.btnPreviewFolder, 2))
+    End Sub
+
+    <Fact>
     Public Sub AFolderWhoseFirstFileIsNoImageIsRefused()
         Dim folder As String = Anim.Parts("notimages", 1)
         File.WriteAllText(Path.Combine(folder, "part0", "000.png"), "text")

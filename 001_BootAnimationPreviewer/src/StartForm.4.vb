@@ -66,6 +66,8 @@ Partial Public Class StartForm
         If FileIO.FileSystem.FileExists(descUP) Then
             FileIO.FileSystem.DeleteFile(descUP)
         End If
+        ' Troubleshoot may have deleted Temp since the program started.
+        FileIO.FileSystem.CreateDirectory(AppDataPath & "\Boot Animation Previewer\Temp")
 
         FileIO.FileSystem.WriteAllText(descUP, infoBoxUP.Text, False)
 
