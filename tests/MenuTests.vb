@@ -51,6 +51,6 @@ Public Class MenuTests
                    main.ExitToolStripMenuItem.PerformClick()
                End Sub)
         Assert.True(main.IsDisposed)
-        Assert.Contains("exit.zip", File.ReadAllText(main.favoritesFile1 & "").Replace("\", "/") & File.ReadAllText(Path.Combine(Anim.AppData, "FavoritesFile2.bff")))
+        Assert.Equal("exit.zip", File.ReadAllText(Path.Combine(Anim.AppData, "FavoritesFile1.bff")))
     End Sub
 End Class
