@@ -5,7 +5,7 @@ Public Class StartTests
 
     ''' <summary>Runs the program's own Main on a thread of its own until its main window shows.</summary>
     Private Shared Function StartProgram(ByRef program As Thread) As StartForm
-        Ui.Run(Sub() Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(open) open.Dispose()))
+        Ui.Run(AddressOf Ui.CloseAll)
         program = New Thread(Sub() GetType(StartForm).Assembly.EntryPoint.Invoke(Nothing, {New String() {}}))
         program.SetApartmentState(ApartmentState.STA)
         program.Start()

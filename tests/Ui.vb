@@ -83,10 +83,15 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>Disposes every open form, of this thread or another.</summary>
+    Public Sub CloseAll()
+        Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(open) open.Dispose())
+    End Sub
+
     ''' <summary>The program's main window, made anew through its default instance.</summary>
     Public Function NewStartForm() As StartForm
         Return Run(Function()
-                       Application.OpenForms.Cast(Of Form)().ToList().ForEach(Sub(open) open.Dispose())
+                       CloseAll()
                        Boot_Animation_Previewer.My.MyProject.Forms.StartForm = Nothing
                        Dim main As StartForm = Boot_Animation_Previewer.My.MyProject.Forms.StartForm
                        main.Show()
@@ -115,9 +120,14 @@ Friend Module Ui
         Return NewStartForm()
     End Function
 
-    Public Sub ChooseZip(main As StartForm, zip As String)
+    ''' <summary>Chooses a zip on the zip tab; then answers what the check says, when it says something.</summary>
+    Public Sub ChooseZip(main As StartForm, zip As String, Optional answer As Action = Nothing)
         Run(Sub() Click(main.PictureBox2))
-        Press(Sub() main.btnChooseZip.PerformClick(), Sub() Choose(zip))
+        Press(Sub() main.btnChooseZip.PerformClick(),
+              Sub()
+                  Choose(zip)
+                  If answer IsNot Nothing Then answer()
+              End Sub)
     End Sub
 
     ''' <summary>Clicks a control, as the mouse does, where a Button's PerformClick would not reach.</summary>

@@ -33,12 +33,7 @@ Public Class ZipTests
         Ui.ChooseZip(main, Anim.Zip("valid", "120 90 20" & NL & "p 0 0 part0", 2))
         Dim broken As String = Path.Combine(Anim.Root, "broken.zip")
         File.WriteAllText(broken, "not a zip")
-        Ui.Run(Sub() Ui.Click(main.PictureBox2))
-        Ui.Press(Sub() main.btnChooseZip.PerformClick(),
-                 Sub()
-                     Ui.Choose(broken)
-                     Assert.NotEmpty(Ui.Answer("OK"))
-                 End Sub)
+        Ui.ChooseZip(main, broken, Sub() Assert.NotEmpty(Ui.Answer("OK")))
         Assert.Equal("Please choose a valid boot animation!", Status())
     End Sub
 
