@@ -3,7 +3,8 @@
 ''' frames are written last first, so that a folder's listing is not their name order.
 ''' </summary>
 Friend Module Anim
-    Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "boot-animation-tests")
+    ''' <summary>The tests' own folder, made when first used, so that what a test writes into it has a place.</summary>
+    Public ReadOnly Root As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "boot-animation-tests")).FullName
     Public ReadOnly AppData As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Boot Animation Previewer")
 
     ''' <summary>A folder of part folders part0, part1, ...; part p holds frames(p) frames.</summary>

@@ -39,6 +39,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub CheckOnStartTellsOfANewerVersion()
+        ' Mono's DownloadFile does not make the folder it saves version.txt into, as Windows' does.
+        Directory.CreateDirectory(Anim.AppData)
         Boot_Animation_Previewer.My.MySettings.Default.LastAutoUpdate = True
         Try
             Using New UpdateServer("9.9.9.9")

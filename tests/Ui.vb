@@ -20,6 +20,14 @@ Friend Module Ui
             thread.IsBackground = True
             thread.Start()
             created.Wait()
+            ' Ends the UI thread before the test domain unloads, which would abort it in the middle of a paint.
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                                 host.Invoke(Sub()
+                                                                                 CloseAll()
+                                                                                 Application.ExitThread()
+                                                                             End Sub)
+                                                                 thread.Join()
+                                                             End Sub
         End If
         Return host
     End Function
