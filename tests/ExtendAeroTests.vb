@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Runtime.InteropServices
 
 ''' <summary>Jobs 14 and 15: the ExtendAero control's glass, its label and its drag.</summary>
@@ -67,12 +66,11 @@ Public Class ExtendAeroTests
                    Dim host As New Form With {.StartPosition = FormStartPosition.Manual, .Location = New Point(100, 100)}
                    host.Controls.Add(aero)
                    host.Show()
-                   Dim mouse As Func(Of String, Point, Object) =
-                       Function(happening, position)
+                   Dim mouse As Action(Of String, Point) =
+                       Sub(happening, position)
                            Cursor.Position = position
-                           Dim handler As MethodInfo = GetType(Control).GetMethod("OnMouse" & happening, BindingFlags.NonPublic Or BindingFlags.Instance)
-                           Return handler.Invoke(aero, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
-                       End Function
+                           Ui.Raise(aero, "OnMouse" & happening, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                       End Sub
                    mouse("Down", New Point(300, 250))
                    mouse("Move", New Point(320, 240))
                    Assert.Equal(New Point(120, 90), host.Location)

@@ -138,9 +138,14 @@ Friend Module Ui
               End Sub)
     End Sub
 
+    ''' <summary>Raises a control's event through its protected handler (OnClick, OnDragDrop, ...), as the system does.</summary>
+    Public Sub Raise(target As Control, handler As String, e As EventArgs)
+        GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
     ''' <summary>Clicks a control, as the mouse does, where a Button's PerformClick would not reach.</summary>
     Public Sub Click(target As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+        Raise(target, "OnClick", EventArgs.Empty)
     End Sub
 
     Private Function Field(owner As Object, name As String) As Object

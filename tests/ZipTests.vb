@@ -85,7 +85,7 @@ Public Class ZipTests
     Private Function Drop(ParamArray files As String()) As String
         Dim data As New DataObject(DataFormats.FileDrop, files)
         Dim message As String = Nothing
-        Ui.Press(Sub() GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.TabPage1, {New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)}),
+        Ui.Press(Sub() Ui.Raise(main.TabPage1, "OnDragDrop", New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All)),
                  Sub() If files.Length <> 1 OrElse Not files(0).EndsWith(".zip") Then message = Ui.Answer("OK"))
         Return message
     End Function
