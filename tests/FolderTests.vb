@@ -60,7 +60,7 @@ Public Class FolderTests
         Dim frames As List(Of String) = Anim.Play(main.btnPreviewFolder, 14)
         Assert.Equal("120 90 25" & Environment.NewLine & "p 2 0 part0" & Environment.NewLine & "p 0 0 part1" & Environment.NewLine,
                      File.ReadAllText(Path.Combine(Anim.AppData, "Temp", "desc.txt")))
-        Assert.Equal({"0.0", "0.1", "0.2", "0.0", "0.1", "0.2", "0.0", "-", "1.0", "1.1", "1.0", "1.1", "1.0", "1.1"}, frames)
+        Assert.Equal({"0.0", "0.1", "0.2", "0.0", "0.1", "0.2", "-", "1.0", "1.1", "1.0", "1.1", "1.0", "1.1", "1.0"}, frames)
     End Sub
 
     <Fact>

@@ -41,7 +41,7 @@ Public Class ZipTests
     Public Sub PreviewPlaysEachPartInNameOrderAtDescSpeedAndLoopsThenStops()
         Ui.ChooseZip(main, Anim.Zip("twoparts", "120 90 25" & NL & "p 1 0 part0" & NL & "p 2 0 part1" & NL, 6, 2))
         Dim frames As List(Of String) = Anim.Play(main.btnPreviewZip, 100)
-        Assert.Equal({"0.0", "0.1", "0.2", "0.3", "0.4", "0.5", "0.0", "-", "1.0", "1.1", "1.0", "1.1", "1.0", "-"}, frames)
+        Assert.Equal({"0.0", "0.1", "0.2", "0.3", "0.4", "0.5", "-", "1.0", "1.1", "1.0", "1.1", "-"}, frames)
         Dim previewer As UnlimitedPreviewer_Zip = Ui.Shown(Of UnlimitedPreviewer_Zip)()
         Assert.Equal(40, Ui.Run(Function() previewer.ShowImage.Interval))
     End Sub
@@ -51,9 +51,13 @@ Public Class ZipTests
         Ui.ChooseZip(main, Anim.Zip("endless", "120 90 50" & NL & "p 1 400 part0" & NL & "p 0 0 part1", 2, 3))
         Dim clock As Stopwatch = Stopwatch.StartNew()
         Dim frames As List(Of String) = Anim.Play(main.btnPreviewZip, 30)
-        Assert.True(clock.ElapsedMilliseconds >= 800, "the part's pause of 400 ms comes after each of its rounds")
-        Assert.Equal({"0.0", "0.1", "0.0", "-", "1.0", "1.1", "1.2", "1.0"}, frames.Take(8))
+        Assert.True(clock.ElapsedMilliseconds >= 400, "the part's pause of 400 ms comes after its round")
+        Assert.Equal({"0.0", "0.1", "-", "1.0", "1.1", "1.2", "1.0", "1.1"}, frames.Take(8))
         Assert.Equal(30, frames.Count)
+        Dim previewer As UnlimitedPreviewer_Zip = Ui.Shown(Of UnlimitedPreviewer_Zip)()
+        Dim replaced As Image = Ui.Run(Function() previewer.PictureBox1.Image)
+        Ui.WaitUntil(Function() previewer.PictureBox1.Image IsNot replaced)
+        Assert.Throws(Of ArgumentException)(Function() replaced.Width)
     End Sub
 
     <Fact>
@@ -62,7 +66,7 @@ Public Class ZipTests
         Ui.ChooseZip(main, Anim.Zip("again", "120 90 50" & NL & "p 1 0 part0" & NL & "p 1 0 part1", 2, 2))
         Ui.Run(Sub() main.radPlayAgain.Checked = True)
         Dim frames As List(Of String) = Anim.Play(main.btnPreviewZip, 10)
-        Assert.Equal({"0.0", "0.1", "0.0", "0.0", "1.0", "1.1", "1.0", "1.0", "0.0", "0.1"}, frames.Take(10))
+        Assert.Equal({"0.0", "0.1", "0.1", "1.0", "1.1", "1.1", "0.0", "0.1", "0.1", "1.0"}, frames.Take(10))
         Dim previewer As UnlimitedPreviewer_Zip = Ui.Shown(Of UnlimitedPreviewer_Zip)()
         Assert.Equal(New Size(136, 128), Ui.Run(Function() previewer.Size))
     End Sub

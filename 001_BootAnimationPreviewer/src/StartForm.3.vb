@@ -63,6 +63,11 @@ Partial Public Class StartForm
             'The file demanded by the user is checked.
             Try
                 Using xzip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(ofd.FileName)
+                    ' An entry whose name leads out of Temp, such as "..\x", refuses the whole archive.
+                    Dim tempFolder As String = GetFullPath(zip.Replace("\", "/") & "/")
+                    For Each entry As Ionic.Zip.ZipEntry In xzip
+                        If Not GetFullPath(Combine(tempFolder, entry.FileName).Replace("\", "/")).StartsWith(tempFolder, StringComparison.Ordinal) Then Throw New IOException(entry.FileName & " would be written outside the Temp folder.")
+                    Next
                     xzip.ExtractAll(zip)
                 End Using
             Catch ex As Exception
@@ -155,8 +160,10 @@ Partial Public Class StartForm
                 ' Needs at least one folder with at least one image, or the index fails. The extra
                 ' 16 and 38 pixels leave room for the window frame, e.g. a 480x800 frame gives a
                 ' 496x838 window.
-                Dim maxw As Integer = ImageLoader.FromFileNoLock(CStr(tmpHldr.Collection.Item(0).Image(0))).Size.Width + 16
-                Dim maxh As Integer = ImageLoader.FromFileNoLock(CStr(tmpHldr.Collection.Item(0).Image(0))).Size.Height + 38
+                Dim firstFrame As Image = ImageLoader.FromFileNoLock(CStr(tmpHldr.Collection.Item(0).Image(0)))
+                Dim maxw As Integer = firstFrame.Size.Width + 16
+                Dim maxh As Integer = firstFrame.Size.Height + 38
+                firstFrame.Dispose()
 
                 Dim dsize As New Size
 
@@ -315,8 +322,10 @@ Partial Public Class StartForm
                 Dim siz As New Size
 
                 ' The image is loaded only to prove it can be read.
-                siz.Width = ImageLoader.FromFileNoLock(prevImage.FullName).Width
-                siz.Height = ImageLoader.FromFileNoLock(prevImage.FullName).Height
+                Using firstImage As Image = ImageLoader.FromFileNoLock(prevImage.FullName)
+                    siz.Width = firstImage.Width
+                    siz.Height = firstImage.Height
+                End Using
                 passed = True
             Catch
                 passed = False

@@ -31,8 +31,10 @@ Partial Public Class StartForm
 
         If My.Settings.AutoSize = True Then
             'zip
-            Dim frmWidth As Integer = ImageLoader.FromFileNoLock(newForm.Collection(0).Image(0)).Size.Width + 16
-            Dim frmHeight As Integer = ImageLoader.FromFileNoLock(newForm.Collection(0).Image(0)).Size.Height + 38
+            Dim firstFrame As Image = ImageLoader.FromFileNoLock(newForm.Collection(0).Image(0))
+            Dim frmWidth As Integer = firstFrame.Size.Width + 16
+            Dim frmHeight As Integer = firstFrame.Size.Height + 38
+            firstFrame.Dispose()
             frmSize.Width = frmWidth
             frmSize.Height = frmHeight
             newForm.Size = frmSize
@@ -54,7 +56,9 @@ Partial Public Class StartForm
         '<a|p> <loopNumber> <loopDelay> <folderName>
 
         infoBoxUP.Multiline = True
-        frmSize = ImageLoader.FromFileNoLock(newForm.Collection(0).Image(0)).Size
+        Using firstFrame As Image = ImageLoader.FromFileNoLock(newForm.Collection(0).Image(0))
+            frmSize = firstFrame.Size
+        End Using
         infoBoxUP.Text = frmSize.Width & " " & frmSize.Height & " " & speed & Environment.NewLine
 
         For Each loopItem In lstLoopCollection
@@ -110,7 +114,8 @@ Partial Public Class StartForm
                 Process.Start(fileName)
             End If
         Catch
-            ShowNotification("I couldn't get Boot Animation Creator." & Environment.NewLine & "Please check your Internet connection!", My.Resources.exclamation)
+            ' This runs on the download thread, which has no message loop; the notice is shown on the form's thread.
+            Me.BeginInvoke(New Action(Sub() ShowNotification("I couldn't get Boot Animation Creator." & Environment.NewLine & "Please check your Internet connection!", My.Resources.exclamation)))
         End Try
 
     End Sub
@@ -150,7 +155,7 @@ Partial Public Class StartForm
             If fileNames.Length <> 1 Then
                 MessageBox.Show("Please drop only one boot animation!", "Boot Animation Previewer", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             Else
-                If fileNames(0).EndsWith(".zip") = False Then
+                If fileNames(0).EndsWith(".zip", StringComparison.OrdinalIgnoreCase) = False Then
                     MessageBox.Show("Please drop a valid boot animation!", "Boot Animation Previewer", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Else
                     Dim IsAnimationValid As Boolean = UnzipAnimation(fileNames(0))
@@ -180,6 +185,11 @@ Partial Public Class StartForm
 
         Try
             Using zipBAZIP As ZipFile = ZipFile.Read(bootAnim)
+                ' An entry whose name leads out of Temp, such as "..\x", refuses the whole archive.
+                Dim tempFolder As String = Path.GetFullPath((AppDataPath & "\Boot Animation Previewer\Temp").Replace("\", "/") & "/")
+                For Each entry As ZipEntry In zipBAZIP
+                    If Not Path.GetFullPath(Path.Combine(tempFolder, entry.FileName).Replace("\", "/")).StartsWith(tempFolder, StringComparison.Ordinal) Then Throw New IOException(entry.FileName & " would be written outside the Temp folder.")
+                Next
                 zipBAZIP.ExtractAll(AppDataPath & "\Boot Animation Previewer\Temp")
             End Using
         Catch exCorrupt As Exception

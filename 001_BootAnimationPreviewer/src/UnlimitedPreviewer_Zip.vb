@@ -18,8 +18,10 @@ Partial Public Class UnlimitedPreviewer_Zip
         Dim picSize As New Size
         ' The picture box takes the size of the first frame of the first part, so Collection must
         ' hold at least one image.
-        picSize.Width = ImageLoader.FromFileNoLock(Collection(0).Image(0)).Width
-        picSize.Height = ImageLoader.FromFileNoLock(Collection(0).Image(0)).Height
+        Using firstFrame As Image = ImageLoader.FromFileNoLock(Collection(0).Image(0))
+            picSize.Width = firstFrame.Width
+            picSize.Height = firstFrame.Height
+        End Using
         PictureBox1.Size = picSize
         txtBox.Multiline = True
         txtBox.Text = My.Computer.FileSystem.ReadAllText(StartForm.AppDataPath + "\Boot Animation Previewer\Temp\desc.txt")
@@ -89,6 +91,7 @@ Partial Public Class UnlimitedPreviewer_Zip
         Dim lngNumOfLoops As Integer
         lngNumOfLoops = strNumOfLoops
         Dim path As String = lstParts(CurrentFolder).Substring(startingIndex)
+        Dim shownImage As Image = PictureBox1.Image
 
         If lngNumOfLoops = 0 Then 'infinite
 
@@ -102,14 +105,17 @@ Partial Public Class UnlimitedPreviewer_Zip
             End If
             PictureBox1.Image = ImageLoader.FromFileNoLock(Collection.GetImageCollection(path)(CurrentImage))
         Else
-            ' intNumberOfLoops counts finished rounds. The part ends once it equals the count.
+            ' intNumberOfLoops counts the rounds whose last frame has shown. The part ends on the
+            ' tick after it equals the count, so the last round neither shows frame 0 nor pauses twice.
             If Not intNumberOfLoops = lngNumOfLoops Then
                 If CurrentImage = Collection.CountImages(Collection.GetImageCollection(path)) - 1 Then
                     CurrentImage = 0
-                    intNumberOfLoops = intNumberOfLoops + 1
                     System.Threading.Thread.Sleep(lngDelayAfter)
                 Else
                     CurrentImage = CurrentImage + 1
+                End If
+                If CurrentImage = Collection.CountImages(Collection.GetImageCollection(path)) - 1 Then
+                    intNumberOfLoops = intNumberOfLoops + 1
                 End If
                 PictureBox1.Image = ImageLoader.FromFileNoLock(Collection.GetImageCollection(path)(CurrentImage))
             Else
@@ -141,7 +147,8 @@ Partial Public Class UnlimitedPreviewer_Zip
             End If
 
         End If
-
+        ' The frame that was replaced or cleared is released, or each tick would keep one more image.
+        If shownImage IsNot Nothing AndAlso shownImage IsNot PictureBox1.Image Then shownImage.Dispose()
 
     End Sub
     ''' <summary>
