@@ -63,11 +63,7 @@ Partial Public Class StartForm
             'The file demanded by the user is checked.
             Try
                 Using xzip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(ofd.FileName)
-                    ' An entry whose name leads out of Temp, such as "..\x", refuses the whole archive.
-                    Dim tempFolder As String = GetFullPath(zip.Replace("\", "/") & "/")
-                    For Each entry As Ionic.Zip.ZipEntry In xzip
-                        If Not GetFullPath(Combine(tempFolder, entry.FileName).Replace("\", "/")).StartsWith(tempFolder, StringComparison.Ordinal) Then Throw New IOException(entry.FileName & " would be written outside the Temp folder.")
-                    Next
+                    RefuseEntriesOutside(xzip, zip)
                     xzip.ExtractAll(zip)
                 End Using
             Catch ex As Exception

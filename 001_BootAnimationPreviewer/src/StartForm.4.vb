@@ -174,6 +174,17 @@ Partial Public Class StartForm
         End If
     End Sub
 
+    ''' <summary>
+    ''' Throws, before anything is extracted, when an entry's name leads out of the folder, such as
+    ''' "..\x"; the whole archive is then refused.
+    ''' </summary>
+    Private Shared Sub RefuseEntriesOutside(archive As ZipFile, folder As String)
+        Dim fullFolder As String = Path.GetFullPath(folder.Replace("\", "/") & "/")
+        For Each entry As ZipEntry In archive
+            If Not Path.GetFullPath(Path.Combine(fullFolder, entry.FileName).Replace("\", "/")).StartsWith(fullFolder, StringComparison.Ordinal) Then Throw New IOException(entry.FileName & " would be written outside the Temp folder.")
+        Next
+    End Sub
+
     Private Function UnzipAnimation(ByVal bootAnim As String) As Boolean
         'Unzip animation here because we're going to retrieve some properties from the description file
         If My.Computer.FileSystem.DirectoryExists(AppDataPath & "\Boot Animation Previewer\Temp") Then
@@ -185,11 +196,7 @@ Partial Public Class StartForm
 
         Try
             Using zipBAZIP As ZipFile = ZipFile.Read(bootAnim)
-                ' An entry whose name leads out of Temp, such as "..\x", refuses the whole archive.
-                Dim tempFolder As String = Path.GetFullPath((AppDataPath & "\Boot Animation Previewer\Temp").Replace("\", "/") & "/")
-                For Each entry As ZipEntry In zipBAZIP
-                    If Not Path.GetFullPath(Path.Combine(tempFolder, entry.FileName).Replace("\", "/")).StartsWith(tempFolder, StringComparison.Ordinal) Then Throw New IOException(entry.FileName & " would be written outside the Temp folder.")
-                Next
+                RefuseEntriesOutside(zipBAZIP, AppDataPath & "\Boot Animation Previewer\Temp")
                 zipBAZIP.ExtractAll(AppDataPath & "\Boot Animation Previewer\Temp")
             End Using
         Catch exCorrupt As Exception
