@@ -1,6 +1,6 @@
 Public Class SpeedEditor
 
-    Private Sub BasePropertiesEditor_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub SpeedEditor_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         numSpeed.Value = StartForm.speed
     End Sub
     Public ReadOnly Property propSpeed As Integer

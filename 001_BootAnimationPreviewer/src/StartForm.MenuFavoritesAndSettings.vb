@@ -134,7 +134,7 @@ Partial Public Class StartForm
         Me.Close()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         TabControl1.SelectTab(5)
     End Sub
 

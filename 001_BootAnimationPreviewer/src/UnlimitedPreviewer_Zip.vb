@@ -9,7 +9,7 @@ Partial Public Class UnlimitedPreviewer_Zip
     ''' <summary>
     ''' Closing the preview also stops the sound that StartForm's player is playing.
     ''' </summary>
-    Private Sub Previewer_Zip_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub UnlimitedPreviewer_Zip_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         StartForm.Player.Ctlcontrols.stop()
     End Sub
 

@@ -32,7 +32,7 @@ Public Class ExtendAero
     ''' Margins are taken once, at load, from the current dock and size, so later dock or size
     ''' changes are not applied. ParentForm must already be set here.
     ''' </summary>
-    Private Sub UserControl1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ExtendAero_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim frameMargins As New Margins
         With frameMargins
             .Top = 0
