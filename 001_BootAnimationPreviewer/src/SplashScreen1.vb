@@ -11,10 +11,10 @@ Public NotInheritable Class SplashScreen1
     End Sub
 
     Private Sub Clean()
-        Dim file As String = AppDataPath + "\Boot Animation Previewer\Updater.exe"
-        Dim file2 As String = AppDataPath + "\Boot Animation Previewer\Ionic.Zip.dll"
-        If My.Computer.FileSystem.FileExists(file) Then My.Computer.FileSystem.DeleteFile(file)
-        If My.Computer.FileSystem.FileExists(file2) Then My.Computer.FileSystem.DeleteFile(file2)
+        Dim updater As String = AppDataPath + "\Boot Animation Previewer\Updater.exe"
+        Dim zipLibrary As String = AppDataPath + "\Boot Animation Previewer\Ionic.Zip.dll"
+        If My.Computer.FileSystem.FileExists(updater) Then My.Computer.FileSystem.DeleteFile(updater)
+        If My.Computer.FileSystem.FileExists(zipLibrary) Then My.Computer.FileSystem.DeleteFile(zipLibrary)
     End Sub
 
     Public Sub Save(ByVal filename As String)
@@ -32,7 +32,7 @@ Public NotInheritable Class SplashScreen1
     End Sub
 
     Public Sub Save(ByVal stream As System.IO.Stream)
-        Dim XML As New XmlSerializer(GetType(ProgramInfo))
+        Dim serializer As New XmlSerializer(GetType(ProgramInfo))
 
         Dim info As New ProgramInfo
         info.appName = "Boot Animation Previewer"
@@ -43,7 +43,7 @@ Public NotInheritable Class SplashScreen1
         info.versionFile = "http://updates.example/Downloads/BootAnimationPreviewer/version.txt"
         info.guid = "{4BF9CB74-8F68-4239-A57D-7DDE1DE480A2}"
 
-        XML.Serialize(stream, info)
+        serializer.Serialize(stream, info)
     End Sub
 
     Private Sub SaveXML()

@@ -8,46 +8,46 @@ Partial Public Class StartForm
 
     Private Sub btnPreviewFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreviewFolder.Click
 
-        Dim newForm As New UnlimitedPreviewer_Zip()
-        Dim infoBoxUP As New TextBox()
+        Dim previewer As New UnlimitedPreviewer_Zip()
+        Dim descBox As New TextBox()
         Dim frmSize As Size
         Dim infoString As String
 
-        For Each fileName As String In lstFolders
+        For Each folder As String In lstFolders
 
-            Dim chosenFolder As DirectoryInfo = New DirectoryInfo(fileName)
-            Dim myImgs As New Images()
+            Dim chosenFolder As DirectoryInfo = New DirectoryInfo(folder)
+            Dim part As New Images()
 
-            Dim ListFiles As New List(Of String)
-            For Each File As String In FileIO.FileSystem.GetFiles(fileName, FileIO.SearchOption.SearchTopLevelOnly, "*.png", "*.jpg", "*.PNG", "*.JPG", "*.jpeg", "*.JPEG")
-                ListFiles.Add(File)
+            Dim frames As New List(Of String)
+            For Each frame As String In FileIO.FileSystem.GetFiles(folder, FileIO.SearchOption.SearchTopLevelOnly, "*.png", "*.jpg", "*.PNG", "*.JPG", "*.jpeg", "*.JPEG")
+                frames.Add(frame)
             Next
 
-            myImgs.Image = ListFiles.ToArray
-            myImgs.Folder = chosenFolder.Name
-            newForm.Collection.Add(myImgs)
+            part.Image = frames.ToArray
+            part.Folder = chosenFolder.Name
+            previewer.Collection.Add(part)
 
         Next
 
         If My.Settings.AutoSize = True Then
             'zip
-            Dim firstFrame As Image = ImageLoader.FromFileNoLock(newForm.Collection(0).Image(0))
+            Dim firstFrame As Image = ImageLoader.FromFileNoLock(previewer.Collection(0).Image(0))
             Dim frmWidth As Integer = firstFrame.Size.Width + 16
             Dim frmHeight As Integer = firstFrame.Size.Height + 38
             firstFrame.Dispose()
             frmSize.Width = frmWidth
             frmSize.Height = frmHeight
-            newForm.Size = frmSize
-            newForm.StartPosition = FormStartPosition.CenterScreen
-            newForm.WindowState = FormWindowState.Normal
+            previewer.Size = frmSize
+            previewer.StartPosition = FormStartPosition.CenterScreen
+            previewer.WindowState = FormWindowState.Normal
         End If
 
-        newForm.ShowImage.Enabled = True
+        previewer.ShowImage.Enabled = True
 
         If chbPlayAgain.Checked Then
-            newForm.autoPlay = True
+            previewer.autoPlay = True
         Else
-            newForm.autoPlay = False
+            previewer.autoPlay = False
         End If
 
         'XDA
@@ -55,27 +55,27 @@ Partial Public Class StartForm
         'p <loopNumber> <loopDelay> <folderName>
         '<a|p> <loopNumber> <loopDelay> <folderName>
 
-        infoBoxUP.Multiline = True
-        Using firstFrame As Image = ImageLoader.FromFileNoLock(newForm.Collection(0).Image(0))
+        descBox.Multiline = True
+        Using firstFrame As Image = ImageLoader.FromFileNoLock(previewer.Collection(0).Image(0))
             frmSize = firstFrame.Size
         End Using
-        infoBoxUP.Text = frmSize.Width & " " & frmSize.Height & " " & speed & Environment.NewLine
+        descBox.Text = frmSize.Width & " " & frmSize.Height & " " & speed & Environment.NewLine
 
         For Each loopItem In lstLoopCollection
             infoString = "p " & loopItem.loopNumber & " " & loopItem.loopDelay & " " & loopItem.folderName
-            infoBoxUP.Text += infoString & Environment.NewLine
+            descBox.Text += infoString & Environment.NewLine
         Next
 
-        Dim descUP As String = AppDataPath & "\Boot Animation Previewer\Temp\desc.txt"
-        If FileIO.FileSystem.FileExists(descUP) Then
-            FileIO.FileSystem.DeleteFile(descUP)
+        Dim descPath As String = AppDataPath & "\Boot Animation Previewer\Temp\desc.txt"
+        If FileIO.FileSystem.FileExists(descPath) Then
+            FileIO.FileSystem.DeleteFile(descPath)
         End If
         ' Troubleshoot may have deleted Temp since the program started.
         FileIO.FileSystem.CreateDirectory(AppDataPath & "\Boot Animation Previewer\Temp")
 
-        FileIO.FileSystem.WriteAllText(descUP, infoBoxUP.Text, False)
+        FileIO.FileSystem.WriteAllText(descPath, descBox.Text, False)
 
-        newForm.Show(Me)
+        previewer.Show(Me)
 
         If chbBootSoundFolder.Checked = True And bootSound <> String.Empty Then
             Player.Ctlcontrols.stop()
@@ -92,9 +92,9 @@ Partial Public Class StartForm
     End Sub
 
     Private Sub GetBootAnimationCreatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetBootAnimationCreatorToolStripMenuItem.Click
-        Dim bac As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + "\TalvoTix\Boot Animation Creator"
-        If FileIO.FileSystem.DirectoryExists(bac) Then
-            Process.Start(bac & "\Boot Animation Creator.exe")
+        Dim bacFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFilesX86) + "\TalvoTix\Boot Animation Creator"
+        If FileIO.FileSystem.DirectoryExists(bacFolder) Then
+            Process.Start(bacFolder & "\Boot Animation Creator.exe")
         Else
             Dim saveBACDialog As New SaveFileDialog
             saveBACDialog.Title = "Download Boot Animation Creator"
@@ -195,9 +195,9 @@ Partial Public Class StartForm
         End If
 
         Try
-            Using zipBAZIP As ZipFile = ZipFile.Read(bootAnim)
-                RefuseEntriesOutside(zipBAZIP, AppDataPath & "\Boot Animation Previewer\Temp")
-                zipBAZIP.ExtractAll(AppDataPath & "\Boot Animation Previewer\Temp")
+            Using archive As ZipFile = ZipFile.Read(bootAnim)
+                RefuseEntriesOutside(archive, AppDataPath & "\Boot Animation Previewer\Temp")
+                archive.ExtractAll(AppDataPath & "\Boot Animation Previewer\Temp")
             End Using
         Catch exCorrupt As Exception
             MessageBox.Show(exCorrupt.Message)
@@ -290,7 +290,7 @@ Partial Public Class StartForm
         End If
     End Sub
 
-    Private Sub Save()
+    Private Sub SaveFavorites()
         'This sub will be used to save stuff
         If lvwFavorites.Items.Count = 0 Then
             'Make sure files don't exist first
@@ -319,27 +319,27 @@ Partial Public Class StartForm
             allDateAdded.Add(item.SubItems(2).Text)
         Next
 
-        Dim tb1 As New TextBox()
-        Dim tb2 As New TextBox()
-        Dim tb3 As New TextBox()
+        Dim namesBox As New TextBox()
+        Dim pathsBox As New TextBox()
+        Dim datesBox As New TextBox()
 
-        tb1.Multiline = True
-        tb2.Multiline = True
-        tb3.Multiline = True
+        namesBox.Multiline = True
+        pathsBox.Multiline = True
+        datesBox.Multiline = True
 
-        tb1.Text = allNames(0)
+        namesBox.Text = allNames(0)
         For i = 1 To allNames.Count - 1
-            tb1.Text += Environment.NewLine & allNames(i)
+            namesBox.Text += Environment.NewLine & allNames(i)
         Next
 
-        tb2.Text = allAnimFiles(0)
+        pathsBox.Text = allAnimFiles(0)
         For i = 1 To allAnimFiles.Count - 1
-            tb2.Text += Environment.NewLine & allAnimFiles(i)
+            pathsBox.Text += Environment.NewLine & allAnimFiles(i)
         Next
 
-        tb3.Text = allDateAdded(0)
+        datesBox.Text = allDateAdded(0)
         For i = 1 To allDateAdded.Count - 1
-            tb3.Text += Environment.NewLine & allDateAdded(i)
+            datesBox.Text += Environment.NewLine & allDateAdded(i)
         Next
 
         If FileIO.FileSystem.FileExists(favoritesFile1) Then
@@ -357,37 +357,37 @@ Partial Public Class StartForm
         Dim writer1 As New StreamWriter(favoritesFile1)
         Dim writer2 As New StreamWriter(favoritesFile2)
         Dim writer3 As New StreamWriter(favoritesFile3)
-        writer1.Write(tb1.Text)
+        writer1.Write(namesBox.Text)
         writer1.Dispose()
         writer1.Close()
-        writer2.Write(tb2.Text)
+        writer2.Write(pathsBox.Text)
         writer2.Dispose()
         writer2.Close()
-        writer3.Write(tb3.Text)
+        writer3.Write(datesBox.Text)
         writer3.Dispose()
         writer3.Close()
     End Sub
 
     Private Sub LoadFavorites()
-        Dim tb1 As New TextBox()
-        Dim tb2 As New TextBox()
-        Dim tb3 As New TextBox()
+        Dim namesBox As New TextBox()
+        Dim pathsBox As New TextBox()
+        Dim datesBox As New TextBox()
 
-        tb1.Multiline = True
-        tb2.Multiline = True
-        tb3.Multiline = True
+        namesBox.Multiline = True
+        pathsBox.Multiline = True
+        datesBox.Multiline = True
 
-        tb1.Text = FileIO.FileSystem.ReadAllText(favoritesFile1)
-        tb2.Text = FileIO.FileSystem.ReadAllText(favoritesFile2)
-        tb3.Text = FileIO.FileSystem.ReadAllText(favoritesFile3)
+        namesBox.Text = FileIO.FileSystem.ReadAllText(favoritesFile1)
+        pathsBox.Text = FileIO.FileSystem.ReadAllText(favoritesFile2)
+        datesBox.Text = FileIO.FileSystem.ReadAllText(favoritesFile3)
 
 
-        For i = 0 To tb1.Lines.Count - 1
-            Dim allItems As New ListViewItem()
-            allItems.Text = tb1.Lines.ElementAt(i)
-            allItems.SubItems.Add(tb2.Lines.ElementAt(i))
-            allItems.SubItems.Add(tb3.Lines.ElementAt(i))
-            lvwFavorites.Items.Add(allItems)
+        For i = 0 To namesBox.Lines.Count - 1
+            Dim favorite As New ListViewItem()
+            favorite.Text = namesBox.Lines.ElementAt(i)
+            favorite.SubItems.Add(pathsBox.Lines.ElementAt(i))
+            favorite.SubItems.Add(datesBox.Lines.ElementAt(i))
+            lvwFavorites.Items.Add(favorite)
         Next
 
     End Sub
@@ -547,10 +547,10 @@ Partial Public Class StartForm
     End Sub
 
     Private Overloads Sub ShowNotification(notifyTitle As String, icon As Image)
-        Dim Not1 As New Notification()
-        Not1.picIcon.Image = icon
-        Not1.lblTitle.Text = notifyTitle
-        Not1.Show()
+        Dim notice As New Notification()
+        notice.picIcon.Image = icon
+        notice.lblTitle.Text = notifyTitle
+        notice.Show()
     End Sub
 
     Private Sub btnAddLoop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddLoop.Click

@@ -49,22 +49,22 @@ Partial Public Class StartForm
         ofd.ShowDialog(Me)
 
         If Not ofd.FileName = String.Empty Then
-            Dim zip As String = AppDataPath & "\Boot Animation Previewer\Temp"
+            Dim tempFolder As String = AppDataPath & "\Boot Animation Previewer\Temp"
 
             'Zip is extracted into AppData.
-            If FileIO.FileSystem.DirectoryExists(zip) Then
+            If FileIO.FileSystem.DirectoryExists(tempFolder) Then
                 ' Temp is wiped first so that a desc.txt left by an earlier archive cannot make a
                 ' new, invalid one pass the check below.
-                Directory.Delete(zip, True)
+                Directory.Delete(tempFolder, True)
             End If
 
-            FileIO.FileSystem.CreateDirectory(zip)
+            FileIO.FileSystem.CreateDirectory(tempFolder)
 
             'The file demanded by the user is checked.
             Try
-                Using xzip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(ofd.FileName)
-                    RefuseEntriesOutside(xzip, zip)
-                    xzip.ExtractAll(zip)
+                Using archive As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(ofd.FileName)
+                    RefuseEntriesOutside(archive, tempFolder)
+                    archive.ExtractAll(tempFolder)
                 End Using
             Catch ex As Exception
                 ' The error is only shown and the method goes on; because Temp was emptied, a
@@ -125,29 +125,29 @@ Partial Public Class StartForm
         Else
 
             'Holder for the images -
-            Dim tmpHldr As New UnlimitedPreviewer_Zip
+            Dim previewer As New UnlimitedPreviewer_Zip
 
             'For every folder -
             For Each folder As String In FileIO.FileSystem.GetDirectories(AppDataPath & "\Boot Animation Previewer\Temp")
                 'Declare. 
                 Dim di As New System.IO.DirectoryInfo(folder)
-                Dim img As New Images
-                Dim lst As New List(Of String)
+                Dim part As New Images
+                Dim frames As New List(Of String)
 
                 ' Each top-level folder becomes one part, named after the folder, holding its
                 ' images, which the collection keeps in file-name order.
                 For Each folderFile As String In FileIO.FileSystem.GetFiles(folder, FileIO.SearchOption.SearchTopLevelOnly, "*.png", "*.jpg", "*.PNG", "*.JPG", "*.jpeg", "*.JPEG")
                     'Add them to the list -
-                    lst.Add(folderFile)
+                    frames.Add(folderFile)
                 Next
 
                 'Holder to the images.
-                img.Image = lst.ToArray
+                part.Image = frames.ToArray
                 'Name the part.
-                img.Folder = di.Name
+                part.Folder = di.Name
 
                 'Add the part to the list.
-                tmpHldr.Collection.Add(img)
+                previewer.Collection.Add(part)
             Next
 
             'Self aligned?
@@ -156,33 +156,33 @@ Partial Public Class StartForm
                 ' Needs at least one folder with at least one image, or the index fails. The extra
                 ' 16 and 38 pixels leave room for the window frame, e.g. a 480x800 frame gives a
                 ' 496x838 window.
-                Dim firstFrame As Image = ImageLoader.FromFileNoLock(CStr(tmpHldr.Collection.Item(0).Image(0)))
-                Dim maxw As Integer = firstFrame.Size.Width + 16
-                Dim maxh As Integer = firstFrame.Size.Height + 38
+                Dim firstFrame As Image = ImageLoader.FromFileNoLock(CStr(previewer.Collection.Item(0).Image(0)))
+                Dim frmWidth As Integer = firstFrame.Size.Width + 16
+                Dim frmHeight As Integer = firstFrame.Size.Height + 38
                 firstFrame.Dispose()
 
-                Dim dsize As New Size
+                Dim frmSize As New Size
 
-                dsize.Width = maxw
-                dsize.Height = maxh
+                frmSize.Width = frmWidth
+                frmSize.Height = frmHeight
 
-                tmpHldr.Size = dsize
-                tmpHldr.StartPosition = FormStartPosition.CenterScreen
-                tmpHldr.WindowState = FormWindowState.Normal
+                previewer.Size = frmSize
+                previewer.StartPosition = FormStartPosition.CenterScreen
+                previewer.WindowState = FormWindowState.Normal
             End If
 
             'Enable the Image Timer, which determines when to change image.
-            tmpHldr.ShowImage.Enabled = True
+            previewer.ShowImage.Enabled = True
 
             'Play animation again?
             If radPlayAgain.Checked Then
-                tmpHldr.autoPlay = True
+                previewer.autoPlay = True
             Else
-                tmpHldr.autoPlay = False
+                previewer.autoPlay = False
             End If
 
             'Display.
-            tmpHldr.Show(Me)
+            previewer.Show(Me)
 
             'Boot sound?
             If chbBootSound.Checked = True And bootSound <> String.Empty Then
@@ -198,7 +198,7 @@ Partial Public Class StartForm
     'Saving properties.
     Private Sub StartForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         'Save favorites.
-        Save()
+        SaveFavorites()
 
         'Saves some properties for caching.
         My.Settings.LastAllowDrop = My.Settings.AllowDrop
@@ -275,8 +275,8 @@ Partial Public Class StartForm
 
         'Result of the last update check.
         If My.Settings.UpdateAvailable = "t" Then
-            Dim sndForm As New UpdateNotification()
-            sndForm.Show()
+            Dim updateAvailable As New UpdateNotification()
+            updateAvailable.Show()
         ElseIf My.Settings.UpdateAvailable = "f" Then
             ShowNotification("Your program is up to date.", My.Resources.ok)
         ElseIf My.Settings.UpdateAvailable = "e" Then

@@ -38,17 +38,17 @@ Partial Public Class UnlimitedPreviewer_Zip
         frmNotification.picIcon.Image = My.Resources.Resources.ok
         frmNotification.lblTitle.Text = "The preview started successfuly!"
         frmNotification.Show()
-        Dim wrCount As Integer = 0
+        Dim lastSpace As Integer = 0
 
         ' The frame rate is the text after the last space of the first line. For "480 800 30" the
         ' interval is 1000 / 30, stored as 33 ms.
         For I = 0 To txtBox.Lines.ElementAt(0).Length - 1
             If txtBox.Lines.ElementAt(0).Chars(I) = " "c Then
-                wrCount = I
+                lastSpace = I
             End If
         Next
 
-        Dim strInterval As String = txtBox.Lines.ElementAt(0).Substring(wrCount + 1)
+        Dim strInterval As String = txtBox.Lines.ElementAt(0).Substring(lastSpace + 1)
         Me.ShowImage.Interval = (1000 / CInt(strInterval))
     End Sub
 
@@ -60,46 +60,46 @@ Partial Public Class UnlimitedPreviewer_Zip
         Dim strNumOfLoops As String = String.Empty
         Dim strDelayAfter As String = String.Empty
         Dim I As Integer = 2
-        Dim startingIndexMini As Integer
+        Dim delayStart As Integer
         For I = 2 To lstParts(CurrentFolder).Length - 1
             If lstParts(CurrentFolder).Chars(I) = " "c Then
-                startingIndexMini = I + 1
+                delayStart = I + 1
                 Exit For
             Else
                 strNumOfLoops &= lstParts(CurrentFolder).Chars(I)
             End If
         Next
 
-        Dim startingIndex As Integer = startingIndexMini
+        Dim pathStart As Integer = delayStart
 
-        For I = startingIndexMini To lstParts(CurrentFolder).Length - 1
+        For I = delayStart To lstParts(CurrentFolder).Length - 1
 
             If lstParts(CurrentFolder).Chars(I) = " "c Then
-                startingIndex = startingIndex + 1
+                pathStart = pathStart + 1
                 Exit For
             Else
                 strDelayAfter &= lstParts(CurrentFolder).Chars(I)
-                startingIndex = startingIndex + 1
+                pathStart = pathStart + 1
             End If
 
         Next
 
-        Dim lngDelayAfter As Integer
+        Dim delayAfter As Integer
         ' The text becomes an integer implicitly and is later used as milliseconds for
         ' Thread.Sleep.
-        lngDelayAfter = strDelayAfter
-        Dim lngNumOfLoops As Integer
-        lngNumOfLoops = strNumOfLoops
-        Dim path As String = lstParts(CurrentFolder).Substring(startingIndex)
+        delayAfter = strDelayAfter
+        Dim numOfLoops As Integer
+        numOfLoops = strNumOfLoops
+        Dim path As String = lstParts(CurrentFolder).Substring(pathStart)
         Dim shownImage As Image = PictureBox1.Image
 
-        If lngNumOfLoops = 0 Then 'infinite
+        If numOfLoops = 0 Then 'infinite
 
             ' CurrentImage starts at -1, so the first tick shows frame 0. Sleep runs on the UI
             ' thread, so the window freezes during the pause.
             If CurrentImage = Collection.CountImages(Collection.GetImageCollection(path)) - 1 Then
                 CurrentImage = 0
-                System.Threading.Thread.Sleep(lngDelayAfter)
+                System.Threading.Thread.Sleep(delayAfter)
             Else
                 CurrentImage = CurrentImage + 1
             End If
@@ -107,10 +107,10 @@ Partial Public Class UnlimitedPreviewer_Zip
         Else
             ' intNumberOfLoops counts the rounds whose last frame has shown. The part ends on the
             ' tick after it equals the count, so the last round neither shows frame 0 nor pauses twice.
-            If Not intNumberOfLoops = lngNumOfLoops Then
+            If Not intNumberOfLoops = numOfLoops Then
                 If CurrentImage = Collection.CountImages(Collection.GetImageCollection(path)) - 1 Then
                     CurrentImage = 0
-                    System.Threading.Thread.Sleep(lngDelayAfter)
+                    System.Threading.Thread.Sleep(delayAfter)
                 Else
                     CurrentImage = CurrentImage + 1
                 End If
@@ -127,7 +127,7 @@ Partial Public Class UnlimitedPreviewer_Zip
                     PictureBox1.Image = Nothing
                     CurrentFolder = CurrentFolder + 1
                     If Not CurrentFolder = lstParts.Count Then
-                        System.Threading.Thread.Sleep(lngDelayAfter)
+                        System.Threading.Thread.Sleep(delayAfter)
                         NextFolder()
                     Else
                         ShowImage.Stop()
@@ -139,7 +139,7 @@ Partial Public Class UnlimitedPreviewer_Zip
                     If CurrentFolder = lstParts.Count Then
                         CurrentFolder = 0
                     End If
-                    System.Threading.Thread.Sleep(lngDelayAfter)
+                    System.Threading.Thread.Sleep(delayAfter)
                     NextFolder()
 
                 End If
