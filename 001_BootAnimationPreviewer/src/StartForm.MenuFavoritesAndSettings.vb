@@ -121,13 +121,11 @@ Partial Public Class StartForm
     End Sub
 
     Private Sub WatchTheVideoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WatchTheVideoToolStripMenuItem.Click
-        Dim ws As String = "http://www.youtube.com/watch?v=DsY1kj5fawc"
-        Process.Start(ws)
+        Process.Start("http://www.youtube.com/watch?v=DsY1kj5fawc")
     End Sub
 
     Private Sub ReadTheTutorialOnXDADevelopersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadTheTutorialOnXDADevelopersToolStripMenuItem.Click
-        Dim xda As String = "http://forum.xda-developers.com/showthread.php?t=1133703"
-        Process.Start(xda)
+        Process.Start("http://forum.xda-developers.com/showthread.php?t=1133703")
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -158,8 +156,7 @@ Partial Public Class StartForm
                 If fileNames(0).EndsWith(".zip", StringComparison.OrdinalIgnoreCase) = False Then
                     MessageBox.Show("Please drop a valid boot animation!", "Boot Animation Previewer", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Else
-                    Dim IsAnimationValid As Boolean = UnzipAnimation(fileNames(0))
-                    If IsAnimationValid = True Then
+                    If UnzipAnimation(fileNames(0)) Then
                         btnPreviewZip_Click(sender, e)
                     End If
                 End If
@@ -274,9 +271,7 @@ Partial Public Class StartForm
 
                     dlgRenameFav.Label1.Text = "Enter name:"
                     dlgRenameFav.Text = "Set name"
-                    Dim dlgR As DialogResult = dlgRenameFav.ShowDialog(Me)
-
-                    If dlgR = Windows.Forms.DialogResult.OK Then
+                    If dlgRenameFav.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                         BAFavorite.Text = dlgRenameFav.Value
                     Else
                         Exit Sub
@@ -421,8 +416,7 @@ Partial Public Class StartForm
                 'File does not exist!
                 ShowNotification("This boot animation does not exist! Please remove it " & Environment.NewLine & "from favorites.", My.Resources.cross)
             Else
-                Dim IsAnimationValid As Boolean = UnzipAnimation(lvwFavorites.SelectedItems(0).SubItems(1).Text)
-                If IsAnimationValid = True Then
+                If UnzipAnimation(lvwFavorites.SelectedItems(0).SubItems(1).Text) Then
                     btnPreviewZip_Click(sender, e)
                 End If
             End If
@@ -556,11 +550,7 @@ Partial Public Class StartForm
     Private Sub btnAddLoop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddLoop.Click
 
         Dim addLoopDlg As New AddLoopForm
-        Dim result As New DialogResult
-
-        result = addLoopDlg.ShowDialog(Me)
-
-        If result = Windows.Forms.DialogResult.OK Then
+        If addLoopDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             lstLoopCollection.Add(addLoopDlg.loopItem)
             lstProperties.Items.Add(addLoopDlg.loopItem.folderName & ", " & addLoopDlg.loopItem.loopNumber & ", " & addLoopDlg.loopItem.loopDelay)
 
@@ -579,20 +569,14 @@ Partial Public Class StartForm
             'Speed editor
             btnRemoveLoop.Enabled = False
             Dim dlgSpeed As New SpeedEditor()
-            Dim dr As DialogResult = dlgSpeed.ShowDialog(Me)
-
-            If dr = Windows.Forms.DialogResult.OK Then
+            If dlgSpeed.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 speed = dlgSpeed.propSpeed
                 lstProperties.Items(0) = "Speed: " & speed & " FPS"
             End If
         ElseIf lstProperties.SelectedIndex > 0 Then
             Dim addLoopDlg As New AddLoopForm
             addLoopDlg.propMode = 1 'EDIT mode
-            Dim result As New DialogResult
-
-            result = addLoopDlg.ShowDialog(Me)
-
-            If result = Windows.Forms.DialogResult.OK Then
+            If addLoopDlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 lstLoopCollection(lstProperties.SelectedIndex - 1) = addLoopDlg.loopItem
                 lstProperties.Items(lstProperties.SelectedIndex) = addLoopDlg.loopItem.folderName & ", " & addLoopDlg.loopItem.loopNumber & ", " & addLoopDlg.loopItem.loopDelay
             End If

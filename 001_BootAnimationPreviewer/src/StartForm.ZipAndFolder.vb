@@ -156,7 +156,7 @@ Partial Public Class StartForm
                 ' Needs at least one folder with at least one image, or the index fails. The extra
                 ' 16 and 38 pixels leave room for the window frame, e.g. a 480x800 frame gives a
                 ' 496x838 window.
-                Dim firstFrame As Image = ImageLoader.FromFileNoLock(CStr(previewer.Collection.Item(0).Image(0)))
+                Dim firstFrame As Image = ImageLoader.FromFileNoLock(previewer.Collection.Item(0).Image(0))
                 Dim frmWidth As Integer = firstFrame.Size.Width + 16
                 Dim frmHeight As Integer = firstFrame.Size.Height + 38
                 firstFrame.Dispose()
