@@ -1,6 +1,6 @@
 Imports System.Runtime.InteropServices
 
-''' <summary>Jobs 14 and 15: the ExtendAero control's glass, its label and its drag.</summary>
+''' <summary>The ExtendAero control's glass, its label and its drag.</summary>
 Public Class ExtendAeroTests
 
     <DllImport("libc")>

@@ -1,4 +1,4 @@
-''' <summary>Job 8: favorites, kept in the three .bff files across restarts.</summary>
+''' <summary>Favorites, kept in the three .bff files across restarts.</summary>
 Public Class FavoritesTests
     Private main As StartForm = Ui.Fresh()
     Private ReadOnly zip As String = Anim.Zip("favorite", "120 90 20" & vbCrLf & "p 0 0 part0", 2)

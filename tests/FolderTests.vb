@@ -1,4 +1,4 @@
-''' <summary>Jobs 7 and 5 on the folder tab: loops, speed and the preview of a folder of part folders.</summary>
+''' <summary>The folder tab: loops, speed, the boot sound and the preview of a folder of part folders.</summary>
 Public Class FolderTests
     Private ReadOnly main As StartForm = Ui.Fresh()
 

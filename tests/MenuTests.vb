@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 
-''' <summary>Job 13: the menu and what its items open.</summary>
+''' <summary>The menu and what its items open.</summary>
 Public Class MenuTests
     Private ReadOnly main As StartForm = Ui.Fresh()
 

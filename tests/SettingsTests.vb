@@ -1,4 +1,4 @@
-''' <summary>Jobs 9 and 10: the Settings tab across a restart, and notifications.</summary>
+''' <summary>The Settings tab across a restart, and notifications.</summary>
 Public Class SettingsTests
     Private main As StartForm = Ui.Fresh()
 

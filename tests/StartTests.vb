@@ -1,6 +1,6 @@
 Imports System.Xml.Linq
 
-''' <summary>Job 1 and the update check on start: the program as My.Application starts it.</summary>
+''' <summary>The start and the update check on start: the program as My.Application starts it.</summary>
 Public Class StartTests
 
     ''' <summary>Runs the program's own Main on a thread of its own until its main window shows.</summary>

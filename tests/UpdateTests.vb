@@ -1,4 +1,4 @@
-''' <summary>Jobs 11 and 12: the update check and the Boot Animation Creator download, against the stand-in.</summary>
+''' <summary>The update check and the Boot Animation Creator download, against the stand-in.</summary>
 Public Class UpdateTests
     Private ReadOnly main As StartForm = Ui.Fresh()
 

@@ -1,4 +1,4 @@
-''' <summary>Jobs 2 to 6: the Welcome tab, and choosing, previewing and dropping a zip.</summary>
+''' <summary>The Welcome tab, and choosing, previewing and dropping a zip.</summary>
 Public Class ZipTests
     Private ReadOnly main As StartForm = Ui.Fresh()
     Private Shared ReadOnly NL As String = vbCrLf
