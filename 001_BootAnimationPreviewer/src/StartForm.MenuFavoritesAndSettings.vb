@@ -100,7 +100,7 @@ Partial Public Class StartForm
             saveBACDialog.Title = "Download Boot Animation Creator"
             saveBACDialog.Filter = "Windows Installer(*.msi)|*.msi"
             If saveBACDialog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                fileName = saveBACDialog.FileName
+                installerFile = saveBACDialog.FileName
                 Dim BACDownload As New Thread(AddressOf GetBootAnimationCreator)
                 BACDownload.Start()
             End If
@@ -109,9 +109,9 @@ Partial Public Class StartForm
 
     Private Sub GetBootAnimationCreator()
         Try
-            My.Computer.Network.DownloadFile("http://talvotix.elementfx.com/Downloads/install_bootanimationcreator.msi", fileName)
+            My.Computer.Network.DownloadFile("http://talvotix.elementfx.com/Downloads/install_bootanimationcreator.msi", installerFile)
             If MessageBox.Show("Download successful! Do you want to launch the Boot Animation Creator setup now?", "Boot Animation Previewer", MessageBoxButtons.YesNo, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
-                Process.Start(fileName)
+                Process.Start(installerFile)
             End If
         Catch
             ' This runs on the download thread, which has no message loop; the notice is shown on the form's thread.

@@ -60,9 +60,10 @@ Partial Public Class StartForm
     Public favoritesFile3 As String = AppDataPath + "\Boot Animation Previewer\FavoritesFile3.bff"
 
     ''' <summary>
-    ''' This is a separate field from the public strFileName. Nothing here keeps the two in step.
+    ''' Where the Boot Animation Creator installer is saved; the download thread reads it. It is
+    ''' not the chosen animation, which strFileName holds.
     ''' </summary>
-    Private fileName As String = String.Empty
+    Private installerFile As String = String.Empty
 
     ''' <summary>
     ''' Field initializers above have already run by the time this body executes. Controls declared

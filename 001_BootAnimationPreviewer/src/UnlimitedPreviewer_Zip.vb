@@ -1,5 +1,5 @@
 Partial Public Class UnlimitedPreviewer_Zip
-    Public txtBox As New System.Windows.Forms.TextBox
+    Public descBox As New System.Windows.Forms.TextBox
     Public Collection As New ImagesCollection
     Public CurrentImage As Integer = -1
     Public CurrentFolder As Integer = 0
@@ -23,11 +23,11 @@ Partial Public Class UnlimitedPreviewer_Zip
             picSize.Height = firstFrame.Height
         End Using
         PictureBox1.Size = picSize
-        txtBox.Multiline = True
-        txtBox.Text = My.Computer.FileSystem.ReadAllText(StartForm.AppDataPath + "\Boot Animation Previewer\Temp\desc.txt")
+        descBox.Multiline = True
+        descBox.Text = My.Computer.FileSystem.ReadAllText(StartForm.AppDataPath + "\Boot Animation Previewer\Temp\desc.txt")
 
         ' Lines starting with "p" are parts, kept in file order. CurrentFolder indexes this list.
-        For Each line As String In txtBox.Lines
+        For Each line As String In descBox.Lines
             If (line.StartsWith("p")) Then
                 lstParts.Add(line)
             End If
@@ -42,13 +42,13 @@ Partial Public Class UnlimitedPreviewer_Zip
 
         ' The frame rate is the text after the last space of the first line. For "480 800 30" the
         ' interval is 1000 / 30, stored as 33 ms.
-        For I = 0 To txtBox.Lines.ElementAt(0).Length - 1
-            If txtBox.Lines.ElementAt(0).Chars(I) = " "c Then
+        For I = 0 To descBox.Lines.ElementAt(0).Length - 1
+            If descBox.Lines.ElementAt(0).Chars(I) = " "c Then
                 lastSpace = I
             End If
         Next
 
-        Dim strInterval As String = txtBox.Lines.ElementAt(0).Substring(lastSpace + 1)
+        Dim strInterval As String = descBox.Lines.ElementAt(0).Substring(lastSpace + 1)
         Me.ShowImage.Interval = (1000 / CInt(strInterval))
     End Sub
 
